@@ -239,6 +239,8 @@ Polea2:
                     ' A status call that returns 1 confirms the reader answers before any
                     ' datalog is requested.
                     If 1 = myRdr.CmdGetStatus(stat) Then
+                        Exito = 1
+                        NumChec = 0
                         Dim Ires As Integer
                         Ires = 1
                         Dim dlog_rdy As Boolean = False
@@ -269,6 +271,7 @@ Polea2:
                                         idx = idx + 1
                                     Loop
                                 End If
+                                If Ires = 1 Then NumChec = NumChec + 1
                                 ' Format 7 records are stored as valid punches in both
                                 ' Checadas and Listado1, format 3 records go to
                                 ' Checadas_error, and any other format is skipped without
@@ -296,7 +299,7 @@ Polea2:
                                         ' The date text is "YYYY MM DD" with spaces. For
                                         ' example, year 24, month 3 and day 7 give "2024 03
                                         ' 07".
-                                        Fecha = HoraChecada & " " & Mes & " " & Dia & vbCr
+                                        Fecha = HoraChecada & " " & Mes & " " & Dia
                                         Hour = myDatalog.pTimestamp.hour
                                         Minute = myDatalog.pTimestamp.minute
                                         Second = myDatalog.pTimestamp.second
@@ -336,7 +339,7 @@ Polea2:
                                         Else
                                             Dia = Dia
                                         End If
-                                        Fecha = HoraChecada & " " & Mes & " " & Dia & vbCr
+                                        Fecha = HoraChecada & " " & Mes & " " & Dia
                                         Hour = myDatalog.pTimestamp.hour
                                         Minute = myDatalog.pTimestamp.minute
                                         Second = myDatalog.pTimestamp.second
