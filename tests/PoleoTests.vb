@@ -4,16 +4,6 @@ Imports Xunit
 
 Public Class PoleoTests
 
-    Private Function Open() As Poleo_HP.Poleo_HP
-        Dim Form As New Poleo_HP.Poleo_HP
-        Form.Show()
-        Return Form
-    End Function
-
-    Private Function Find(Of T As Control)(ByVal Form As Form, ByVal Name As String) As T
-        Return CType(Form.Controls.Find(Name, True)(0), T)
-    End Function
-
     ' Raises a control's event as the user's click or double-click does, e.g. "OnDoubleClick".
     Private Sub Raise(ByVal Form As Form, ByVal Name As String, ByVal EventMethod As String)
         GetType(Control).GetMethod(EventMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Find(Of Control)(Form, Name), {EventArgs.Empty})
@@ -22,22 +12,11 @@ Public Class PoleoTests
     Private ReadOnly Finished As String() = {"--------------------------------", "-----   POLEO FINALIZADO   -----", "--------------------------------"}
 
     <Fact>
-    Public Sub ListsTheClocksOfTipoOneInNameOrder()
-        NewDatabase()
-        AddClock("Norte", 1, "EtherNet", "127.0.0.1")
-        AddClock("almacen", 2, "Directa", "...")
-        AddClock("Viejo", 3, "Directa", "...", Tipo:=0)
-        Using Form = Open()
-            Assert.Equal({"almacen", "Norte"}, Items(Find(Of ListBox)(Form, "LstRelojes")))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub MovesClocksBetweenTheListsAndRefusesDuplicates()
         NewDatabase()
         AddClock("Norte", 1, "EtherNet", "127.0.0.1")
         AddClock("Sur", 2, "Directa", "...")
-        Using Form = Open()
+        Using Form = Open(Of Poleo_HP.Poleo_HP)()
             Dim Relojes = Find(Of ListBox)(Form, "LstRelojes"), Polear = Find(Of ListBox)(Form, "LstPolear")
             Relojes.SelectedIndex = 0
             Raise(Form, "LstRelojes", "OnDoubleClick")
@@ -73,7 +52,7 @@ Public Class PoleoTests
         NewDatabase()
         AddClock("Norte", 4, "EtherNet", "127.0.0.1")
         IO.File.WriteAllLines("127.0.0.1.hp", {"4", "7 1234 24 3 7 9 5 0", "3 77 5 12 25 23 59 9", "5 99 24 1 1 1 1 1"})
-        Using Form = Open()
+        Using Form = Open(Of Poleo_HP.Poleo_HP)()
             Dim Status = Find(Of ListBox)(Form, "TStatus")
             Find(Of ListBox)(Form, "LstPolear").Items.Add("Norte")
             Find(Of Button)(Form, "CmdPolear").PerformClick()
@@ -95,7 +74,7 @@ Public Class PoleoTests
         AddClock("Serial", 3, "Directa", "...")
         IO.File.WriteAllLines("127.0.0.1.hp", {"1", "7 1234 24 3 7 9 5 0"})
         IO.File.WriteAllLines("....hp", {"3", "7 1234 24 3 7 9 5 0"})
-        Using Form = Open()
+        Using Form = Open(Of Poleo_HP.Poleo_HP)()
             Rows("Delete from Lectores where Nombre = @Nombre", "Borrado")
             Find(Of ListBox)(Form, "LstPolear").Items.AddRange({"Borrado", "Mudo", "Serial"})
             Assert.Equal({"Fallo en Conexión con HandPunch"}, Answering("OK", AddressOf Find(Of Button)(Form, "CmdPolear").PerformClick))

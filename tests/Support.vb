@@ -44,6 +44,16 @@ Module Support
         Return Result
     End Function
 
+    Public Function Open(Of T As {Form, New})() As T
+        Dim Form As New T
+        Form.Show()
+        Return Form
+    End Function
+
+    Public Function Find(Of T As Control)(ByVal Form As Form, ByVal Name As String) As T
+        Return CType(Form.Controls.Find(Name, True)(0), T)
+    End Function
+
     Public Function Items(ByVal List As ListBox) As String()
         Return List.Items.Cast(Of Object).Select(Function(I) CStr(I)).ToArray()
     End Function

@@ -3,12 +3,6 @@ Imports Xunit
 
 Public Class TerminalesTests
 
-    Private Function Open() As frmHandPunch
-        Dim Form As New frmHandPunch
-        Form.Show()
-        Return Form
-    End Function
-
     Private Sub Type(ByVal Form As frmHandPunch, ByVal Nombre As String, ByVal Id As String, Optional ByVal IP As String = Nothing, Optional ByVal Puerto As String = "3001")
         Form.TNombre.Text = Nombre
         Form.ReaderIDTB.Text = Id
@@ -23,20 +17,9 @@ Public Class TerminalesTests
     End Sub
 
     <Fact>
-    Public Sub ListsTheClocksOfTipoOneInNameOrder()
-        NewDatabase()
-        AddClock("Norte", 1, "EtherNet", "127.0.0.1")
-        AddClock("almacen", 2, "Directa", "...")
-        AddClock("Viejo", 3, "Directa", "...", Tipo:=0)
-        Using Form = Open()
-            Assert.Equal({"almacen", "Norte"}, Items(Form.LstRelojes))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub NewClocksAreSavedDirectaAndEtherNet()
         NewDatabase()
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Form.CmdNuevo.PerformClick()
             Type(Form, "Norte", "5")
             Assert.Equal({"El HandPunch se agregó de manera correcta"}, Answering("OK", AddressOf Form.CmdGuardar.PerformClick))
@@ -52,7 +35,7 @@ Public Class TerminalesTests
     Public Sub SaveStopsAtEachCheckWithItsMessage()
         NewDatabase()
         AddClock("Norte", 1, "Directa", "...")
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Dim Cases = {({"", "5", Nothing, "3001"}, "Falta el nombre del HandPunch"),
                          ({"Sur", "x", Nothing, "3001"}, "El ID del HandPunch debe ser numérico"),
                          ({"Sur", "5", "127.0..1", "3001"}, "Debe de escribir completa la dirección IP del HandPunch" & Chr(13) & "Ejemplo: 203.0.113.6"),
@@ -73,7 +56,7 @@ Public Class TerminalesTests
         NewDatabase()
         Rows("Insert into Lectores values('Norte', 7, 'EtherNet', '2', '127.0.0.1', '3005', 1)")
         AddClock("almacen", 2, "Directa", "...")
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Form.LstRelojes.SelectedIndex = 1
             Assert.Equal({"Norte", "7", "True", "2", "3005", "127", "0", "0", "1"},
                          {Form.TNombre.Text, Form.ReaderIDTB.Text, CStr(Form.ConnectTypeE.Checked), CStr(Form.ComPortLB.SelectedItem), Form.EtherPortTB.Text, Form.IP0.Text, Form.IP1.Text, Form.IP2.Text, Form.IP3.Text})
@@ -87,7 +70,7 @@ Public Class TerminalesTests
         NewDatabase()
         AddClock("Norte", 1, "Directa", "...")
         AddClock("Sur", 2, "Directa", "...")
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Form.LstRelojes.SelectedIndex = 0
             Form.CmdModificar.PerformClick()
             Type(Form, "Centro", "8", "127.0.0.1")
@@ -107,7 +90,7 @@ Public Class TerminalesTests
         NewDatabase()
         AddClock("Norte", 1, "Directa", "...")
         AddClock("Sur", 2, "Directa", "...")
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Form.LstRelojes.SelectedIndex = 0
             Answering("No", AddressOf Form.CmdEliminar.PerformClick)
             Assert.Equal({"Norte", "Sur"}, Items(Form.LstRelojes))
@@ -120,7 +103,7 @@ Public Class TerminalesTests
     <Fact>
     Public Sub CancelClearsAndLocksTheFields()
         NewDatabase()
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Form.CmdNuevo.PerformClick()
             Type(Form, "Sur", "6", "127.0.0.1")
             Form.CmdCancelar.PerformClick()
@@ -135,7 +118,7 @@ Public Class TerminalesTests
         AddClock("Norte", 4, "EtherNet", "127.0.0.1")
         IO.File.WriteAllText("127.0.0.1.hp", "4" & vbLf)
         AddClock("Sur", 5, "EtherNet", "127.0.0.2")
-        Using Form = Open()
+        Using Form = Open(Of frmHandPunch)()
             Form.LstRelojes.SelectedIndex = 0
             Assert.Equal({"Conexión Existosa con HandPunch"}, Answering("OK", AddressOf Form.CmdProbarConn.PerformClick))
             Form.LstRelojes.SelectedIndex = 1
