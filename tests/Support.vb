@@ -17,9 +17,10 @@ Module Support
         Rows(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Casistencia.sql")))
     End Sub
 
-    Public Sub AddClock(ByVal Nombre As String, ByVal ReaderId As Integer, ByVal Conexion As String, ByVal IP As String, Optional ByVal Tipo As Integer = 1)
-        Rows("Insert into Lectores values(@Nombre, @ReaderId, @Conexion, '1', @IP, '3001', @Tipo)",
-             Nombre, ReaderId, Conexion, IP, Tipo)
+    Public Sub AddClock(ByVal Nombre As String, ByVal ReaderId As Integer, ByVal Conexion As String, ByVal IP As String,
+                        Optional ByVal Tipo As Integer = 1, Optional ByVal PCom As String = "1", Optional ByVal Puerto As String = "3001")
+        Rows("Insert into Lectores values(@Nombre, @ReaderId, @Conexion, @PCom, @IP, @Puerto, @Tipo)",
+             Nombre, ReaderId, Conexion, PCom, IP, Puerto, Tipo)
     End Sub
 
     ' Runs the SQL on the database, its values given as parameters @Nombre, @ReaderId, ... in the

@@ -54,7 +54,7 @@ Public Class TerminalesTests
     <Fact>
     Public Sub PickingAClockShowsItsRow()
         NewDatabase()
-        Rows("Insert into Lectores values('Norte', 7, 'EtherNet', '2', '127.0.0.1', '3005', 1)")
+        AddClock("Norte", 7, "EtherNet", "127.0.0.1", PCom:="2", Puerto:="3005")
         AddClock("almacen", 2, "Directa", "...")
         Using Form = Open(Of frmHandPunch)()
             Form.LstRelojes.SelectedIndex = 1
