@@ -118,10 +118,13 @@ Public Class TerminalesTests
         AddClock("Norte", 4, "EtherNet", "127.0.0.1")
         IO.File.WriteAllText("127.0.0.1.hp", "4" & vbLf)
         AddClock("Sur", 5, "EtherNet", "127.0.0.2")
+        AddClock("Oeste", 6, "EtherNet", "127.0.0.1")
         Using Form = Open(Of frmHandPunch)()
             Form.LstRelojes.SelectedIndex = 0
             Assert.Equal({"Conexión Existosa con HandPunch"}, Answering("OK", AddressOf Form.CmdProbarConn.PerformClick))
             Form.LstRelojes.SelectedIndex = 1
+            Assert.Equal({"Fallo en Conexión con HandPunch"}, Answering("OK", AddressOf Form.CmdProbarConn.PerformClick))
+            Form.LstRelojes.SelectedIndex = 2
             Assert.Equal({"Fallo en Conexión con HandPunch"}, Answering("OK", AddressOf Form.CmdProbarConn.PerformClick))
         End Using
     End Sub

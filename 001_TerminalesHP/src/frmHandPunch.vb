@@ -342,7 +342,7 @@ Partial Public Class frmHandPunch
 		Dim st As New RSI_STATUS
 		imyip = IP0.Text & "." & IP1.Text & "." & IP2.Text & "." & IP3.Text
 		ret = myIP.Connect(imyip)
-		' A return of 1 from Connect is the only case that reports success.
+		' Success is reported only when Connect and the reader's status call both return 1.
 		If ret = 1 Then
 			'--------------------------------------------------------------
 			' Link the reader. Connect it to the network.
@@ -351,7 +351,11 @@ Partial Public Class frmHandPunch
 			myNetwork.Attach(myRdr)
 			myNetwork.SetCom(myIP)
 			ret = myRdr.CmdGetStatus(st)
-			MsgBox("Conexión Existosa con HandPunch")
+			If ret = 1 Then
+				MsgBox("Conexión Existosa con HandPunch")
+			Else
+				MsgBox("Fallo en Conexión con HandPunch")
+			End If
 			myIP.Disconnect()
 			myNetwork.Detach(myRdr)
 		Else
