@@ -63,6 +63,10 @@ Public Class PoleoTests
             Find(Of Button)(Form, "CmdPolear").PerformClick()
             Assert.Equal({"Consultando el lector NORTE", "No hay checadas en el reloj NORTE"}.Concat(Finished), Items(Status))
             Assert.Single(Rows("Select * from Checadas"))
+            ' A record that cannot be read ends the poll; the one before it is not stored again.
+            IO.File.WriteAllLines("127.0.0.1.hp", {"4", "7 55 24 3 7 10 0 0", "7 12x4 24 3 7 10 1 0", "7 56 24 3 7 10 2 0"})
+            Find(Of Button)(Form, "CmdPolear").PerformClick()
+            Assert.Equal({"2024 03 07|1234|09:05:00", "2024 03 07|55|10:00:00"}, Rows("Select * from Checadas"))
         End Using
     End Sub
 

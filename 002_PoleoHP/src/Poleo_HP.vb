@@ -258,7 +258,8 @@ Polea2:
                             Dim idx As Integer
                             ' The reader is drained one record at a time. After each record
                             ' the status is read again, and the loop ends when the reader
-                            ' reports no pending datalog or a status call fails.
+                            ' reports no pending datalog, a status call fails or no datalog
+                            ' can be read.
                             Do While dlog_rdy And (Ires = 1)
                                 Ires = myRdr.CmdGetDatalog(myDatalog)       ' Request latest datalog
                                 If 0 = Ires Then
@@ -271,7 +272,8 @@ Polea2:
                                         idx = idx + 1
                                     Loop
                                 End If
-                                If Ires = 1 Then NumChec = NumChec + 1
+                                If 0 = Ires Then Exit Do
+                                NumChec = NumChec + 1
                                 ' Format 7 records are stored as valid punches in both
                                 ' Checadas and Listado1, format 3 records go to
                                 ' Checadas_error, and any other format is skipped without
@@ -378,6 +380,8 @@ Polea2:
                         myIP.Dispose()
                         myIP = Nothing
                     End If
+                Else
+                    myIP.Dispose()
                 End If
             Case "Directa"
 

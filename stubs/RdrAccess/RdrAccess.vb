@@ -113,11 +113,15 @@ Namespace RecogSys.RdrAccess
             Return 1
         End Function
 
-        ' Hands out the oldest datalog once: its line leaves the clock file.
+        ' Hands out the oldest datalog once: its line leaves the clock file. A line that is not eight
+        ' numbers is a record that arrives garbled: it leaves the file too, and the call returns 0.
         Public Function CmdGetDatalog(ByVal Datalog As RSI_DATALOG) As Integer
             Dim Lines As List(Of String) = ReadClock()
             If Lines Is Nothing OrElse Lines.Count < 2 Then Return 0
             Dim Parts() As String = Lines(1).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+            Lines.RemoveAt(1)
+            File.WriteAllLines(Network.Com.ClockFile, Lines)
+            If Parts.Length <> 8 OrElse Not Parts.All(Function(P) Integer.TryParse(P, Nothing)) Then Return 0
             Datalog.format = CInt(Parts(0))
             Datalog.pOperand.ID = CInt(Parts(1))
             With Datalog.pTimestamp
@@ -128,8 +132,6 @@ Namespace RecogSys.RdrAccess
                 .minute = CInt(Parts(6))
                 .second = CInt(Parts(7))
             End With
-            Lines.RemoveAt(1)
-            File.WriteAllLines(Network.Com.ClockFile, Lines)
             Return 1
         End Function
 
