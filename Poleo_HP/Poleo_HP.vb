@@ -31,7 +31,7 @@ Public Class Poleo_HP
     Public Function Conecta()
         ' Without the database file the program cannot work, so it ends the process here.
         If Not System.IO.File.Exists("c:\Casistencia\Casistencia.mdb") Then
-            MsgBox("La base de datos no existe", 16)
+            MsgBox("La base de datos no existe", MsgBoxStyle.Critical)
             End
         End If
 
@@ -81,7 +81,7 @@ Public Class Poleo_HP
         Return 0
 ' Reached only on error. The function then returns Nothing instead of 0.
 Error1:
-        MsgBox("Error en función de Listado de Lectores", 64)
+        MsgBox("Error en función de Listado de Lectores", MsgBoxStyle.Information)
     End Function
 
     Private Sub Poleo_HP_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

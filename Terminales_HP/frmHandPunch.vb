@@ -178,8 +178,8 @@ Partial Public Class frmHandPunch
 					Exit Sub
 				End If
 		End Select
-		' An ADO recordset cannot be opened again while it is still open; State 1 means open.
-		If RstLectores.State = 1 Then RstLectores.Close()
+		' An ADO recordset cannot be opened again while it is still open.
+		If RstLectores.State = ADODB.ObjectStateEnum.adStateOpen Then RstLectores.Close()
 		RstLectores.Open("Select * from lectores where Nombre='" & SqlTexto(Trim(TNombre.Text)) & "' ")
 		' Names must be unique because modify and delete find their row by Nombre alone.
 		If RstLectores.RecordCount > 0 Then
@@ -227,14 +227,14 @@ Partial Public Class frmHandPunch
 	Public Function Carga_HP()
 		Dim i As Integer
 		On Error Resume Next
-		If RstRecarga.State = 1 Then RstRecarga.Close()
+		If RstRecarga.State = ADODB.ObjectStateEnum.adStateOpen Then RstRecarga.Close()
 		RstRecarga.Open("Select Nombre,Tipo from Lectores where Tipo=1 order by Nombre Asc")
 		LstRelojes.Items.Clear()
 		For i = 1 To RstRecarga.RecordCount
 			LstRelojes.Items.Add(RstRecarga.Fields.Item("Nombre").Value)
 			RstRecarga.MoveNext()
 		Next 
-		If RstRecarga.State = 1 Then RstRecarga.Close()
+		If RstRecarga.State = ADODB.ObjectStateEnum.adStateOpen Then RstRecarga.Close()
 		LstRelojes.Enabled = True
 	End Function
 	''' <summary>
@@ -248,7 +248,7 @@ Partial Public Class frmHandPunch
 			End
 		End If
 		' Closing first lets this be called again while the connection is still open.
-		If CnnPrincipal.State = 1 Then CnnPrincipal.Close()
+		If CnnPrincipal.State = ADODB.ObjectStateEnum.adStateOpen Then CnnPrincipal.Close()
 		CnnPrincipal.ConnectionString = "Driver={Microsoft Access Driver (*.mdb)};DBQ=C:\Casistencia\Casistencia.mdb;Pwd=DB_PASSWORD"
         CadConecta = "Driver={Microsoft Access Driver (*.mdb)};DBQ=C:\CAsistencia\CAsistencia.mdb;Pwd=DB_PASSWORD"
 		CnnPrincipal.Open()
@@ -292,7 +292,7 @@ Partial Public Class frmHandPunch
 		Dim Punto As Integer
 		Dim Punto2 As Integer
 		Dim Punto3 As Integer
-		If RstLectores.State = 1 Then RstLectores.Close()
+		If RstLectores.State = ADODB.ObjectStateEnum.adStateOpen Then RstLectores.Close()
 		RstLectores.Open("Select * from lectores Where Nombre='" & SqlTexto(Trim(LstRelojes.Items(LstRelojes.SelectedIndex))) & "'")
 		If RstLectores.RecordCount > 0 Then
 			TNombre.Text = RstLectores.Fields("Nombre").Value
@@ -475,8 +475,7 @@ Partial Public Class frmHandPunch
 		End Select
 		
 		io = MsgBox("Esta seguro de modificar la información del HandPunch: " & NombreAnt, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Modificar?")
-		' 7 is the No answer from a Yes/No message box.
-		If io = 7 Then Exit Sub
+		If io = MsgBoxResult.No Then Exit Sub
 		
 		If ConnectTypeD.Checked = True Then
 			TipoCon = "Directa"
@@ -493,7 +492,7 @@ Partial Public Class frmHandPunch
 		' The duplicate check runs only when the name changed; with the old name the query would
 		' find the clock's own row.
 		If Trim(TNombre.Text) <> Trim(NombreAnt) Then
-			If RstLectores.State = 1 Then RstLectores.Close()
+			If RstLectores.State = ADODB.ObjectStateEnum.adStateOpen Then RstLectores.Close()
 			RstLectores.Open("Select * from Lectores where Nombre='" & SqlTexto(Trim(TNombre.Text)) & "'")
 			If RstLectores.RecordCount > 0 Then
 				MsgBox("Ese nombre de HandPunch ya existe, escriba otro", MsgBoxStyle.Critical, "Error")
@@ -517,12 +516,12 @@ Partial Public Class frmHandPunch
 		CmdNuevo.Enabled = False
 		CmdGuardar.Enabled = False
 		CmdModificar.Enabled = False
-		If RstLectores.State = 1 Then RstLectores.Close()
+		If RstLectores.State = ADODB.ObjectStateEnum.adStateOpen Then RstLectores.Close()
 		RstLectores.Open("Select * from Lectores where Nombre='" & SqlTexto(Trim(TNombre.Text)) & "' ")
 		Respuesta = MsgBox("¿Desea realmente eliminar el HandPunch: " & TNombre.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Eliminar?")
 		
 		' On No, the buttons turned off above are turned back on.
-		If Respuesta = 7 Then
+		If Respuesta = MsgBoxResult.No Then
 			CmdNuevo.Enabled = True
 			CmdModificar.Enabled = True
 			Exit Sub
