@@ -219,11 +219,9 @@ Polea2:
         ' without contacting the reader.
         Select Case TipoConn
             Case "EtherNet"
-                Dim NombreHost As String
                 Dim result As Integer
-                NombreHost = HostName
-                result = myIP.Connect(NombreHost)
-                myIP.SetHost(NombreHost)
+                result = myIP.Connect(HostName)
+                myIP.SetHost(HostName)
                 ' Connect returns 1 on success. On any other result nothing more is attempted
                 ' for this reader.
                 If result = 1 Then
@@ -242,7 +240,6 @@ Polea2:
                         Exito = 1
                         NumChec = 0
                         Dim Ires As Integer
-                        Ires = 1
                         Dim dlog_rdy As Boolean = False
 
                         Dim myStat As RSI_STATUS = New RSI_STATUS()
@@ -289,14 +286,10 @@ Polea2:
                                         Mes = myDatalog.pTimestamp.month
                                         If Mes.Length = 1 Then
                                             Mes = "0" & Mes
-                                        Else
-                                            Mes = Mes
                                         End If
                                         Dia = myDatalog.pTimestamp.day
                                         If Dia < 10 Then
                                             Dia = "0" & Dia
-                                        Else
-                                            Dia = Dia
                                         End If
                                         ' The date text is "YYYY MM DD" with spaces. For
                                         ' example, year 24, month 3 and day 7 give "2024 03
@@ -331,15 +324,11 @@ Polea2:
                                         Mes = myDatalog.pTimestamp.month
                                         If Mes.Length = 1 Then
                                             Mes = "0" & Mes
-                                        Else
-                                            Mes = Mes
                                         End If
                                         HoraChecada = "20" & Strings.Right("0" & HoraChecada, 2)
                                         Dia = myDatalog.pTimestamp.day
                                         If Dia < 10 Then
                                             Dia = "0" & Dia
-                                        Else
-                                            Dia = Dia
                                         End If
                                         Fecha = HoraChecada & " " & Mes & " " & Dia
                                         Hour = myDatalog.pTimestamp.hour
