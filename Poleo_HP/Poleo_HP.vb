@@ -67,16 +67,16 @@ Public Class Poleo_HP
     End Function
 
     Public Function Carga_HP()
-        Dim Campos
+        Dim Registro
         On Error GoTo Error1
         If RstRecarga.State = adStateOpen Then RstRecarga.Close()
         ' Only readers with Tipo 1 are listed, sorted by name.
         RstRecarga.Open("Select Nombre,Tipo from lectores where Tipo=1 order by Nombre Asc")
         LstRelojes.Items.Clear()   ' Limpiamos la lista
-        For Campos = 1 To RstRecarga.RecordCount   ' Recorremos el Recordset
+        For Registro = 1 To RstRecarga.RecordCount   ' Recorremos el Recordset
             LstRelojes.Items.Add(RstRecarga.Fields("Nombre").Value)
             RstRecarga.MoveNext() ' Pasamos al siguiente registro
-        Next Campos
+        Next Registro
         If RstRecarga.State = adStateOpen Then RstRecarga.Close()
         Return 0
 ' Reached only on error. The function then returns Nothing instead of 0.
@@ -204,7 +204,7 @@ Polea2:
         TStatus.Items.Add("--------------------------------")
     End Sub
     Public Function Conecta_HP(ByVal LectorHP As String)
-        Dim HoraChecada, Fecha As Object
+        Dim Anio, Fecha As Object
         Dim LectorNum As Long
         Dim Dia, Mes, Hour, Minute, Second As String
         Dim Horas As String
@@ -278,11 +278,11 @@ Polea2:
                                 Select Case myDatalog.format
                                     Case CType(7, RSI_DATALOG_FORMAT)
                                         LectorNum = myDatalog.pOperand.GetID()
-                                        HoraChecada = myDatalog.pTimestamp.year
+                                        Anio = myDatalog.pTimestamp.year
                                         ' The timestamp year is cut to two digits and prefixed
                                         ' with "20", so year 5 gives "2005" and year 24 gives
                                         ' "2024".
-                                        HoraChecada = "20" & Strings.Right("0" & HoraChecada, 2)
+                                        Anio = "20" & Strings.Right("0" & Anio, 2)
                                         Mes = myDatalog.pTimestamp.month
                                         If Mes.Length = 1 Then
                                             Mes = "0" & Mes
@@ -294,7 +294,7 @@ Polea2:
                                         ' The date text is "YYYY MM DD" with spaces. For
                                         ' example, year 24, month 3 and day 7 give "2024 03
                                         ' 07".
-                                        Fecha = HoraChecada & " " & Mes & " " & Dia
+                                        Fecha = Anio & " " & Mes & " " & Dia
                                         Hour = myDatalog.pTimestamp.hour
                                         Minute = myDatalog.pTimestamp.minute
                                         Second = myDatalog.pTimestamp.second
@@ -320,17 +320,17 @@ Polea2:
                                     'Situacion de error
                                     Case CType(3, RSI_DATALOG_FORMAT)
                                         LectorNum = myDatalog.pOperand.GetID()
-                                        HoraChecada = myDatalog.pTimestamp.year
+                                        Anio = myDatalog.pTimestamp.year
                                         Mes = myDatalog.pTimestamp.month
                                         If Mes.Length = 1 Then
                                             Mes = "0" & Mes
                                         End If
-                                        HoraChecada = "20" & Strings.Right("0" & HoraChecada, 2)
+                                        Anio = "20" & Strings.Right("0" & Anio, 2)
                                         Dia = myDatalog.pTimestamp.day
                                         If Dia < 10 Then
                                             Dia = "0" & Dia
                                         End If
-                                        Fecha = HoraChecada & " " & Mes & " " & Dia
+                                        Fecha = Anio & " " & Mes & " " & Dia
                                         Hour = myDatalog.pTimestamp.hour
                                         Minute = myDatalog.pTimestamp.minute
                                         Second = myDatalog.pTimestamp.second

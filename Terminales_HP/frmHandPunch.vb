@@ -127,7 +127,7 @@ Partial Public Class frmHandPunch
 	''' Marks the connection as direct (TempConnect 0) and clears the IP boxes, so a direct clock is
 	''' saved with an empty address.
 	''' </summary>
-	Private Sub ConnectType_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ConnectTypeD.CheckedChanged
+	Private Sub ConnectTypeD_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ConnectTypeD.CheckedChanged
 		IP0.Text = ""
 		IP1.Text = ""
 		IP2.Text = ""
